@@ -39,6 +39,30 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property Code() As String
+            Get
+                Return CType(Me("Code"),String)
+            End Get
+            Set
+                Me("Code") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("30")>  _
+        Public Property TrialNumber() As Integer
+            Get
+                Return CType(Me("TrialNumber"),Integer)
+            End Get
+            Set
+                Me("TrialNumber") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -96,7 +96,7 @@ Public Class frmChat
     End Sub
 
     Private Sub ExitApp()
-        Dim instances As Process() = Process.GetProcessesByName("TorlavoChat")
+        Dim instances As Process() = Process.GetProcessesByName("ObteLor")
         Dim z As Process
         For Each z In instances
             z.Kill()
@@ -280,7 +280,7 @@ Public Class frmChat
     End Sub
 
     Private Sub OptionCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionCode.Click
-        frmRegisterNo.ShowDialog()
+        frmPurCode.ShowDialog()
     End Sub
 
     Private Sub FindComputerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionRefresh.Click

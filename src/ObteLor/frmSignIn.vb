@@ -109,7 +109,7 @@ Public Class frmSignIn
 
     Private Sub btnCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCode.Click
 
-        frmRegisterNo.ShowDialog()
+        frmPurCode.ShowDialog()
 
     End Sub
 
