@@ -3,7 +3,7 @@ Namespace ObteLor
 Public Class frmOption
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
@@ -12,7 +12,7 @@ Public Class frmOption
         Else
             RemoveAutoStart()
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub CreateAutoStart()
         Try
