@@ -431,7 +431,7 @@ Partial Class frmChat
         Me.MainMenuStrip = Me.MenuStrip1
         Me.MaximizeBox = False
         Me.Name = "frmChat"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "ObteLor"
         Me.grpChat.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

@@ -58,6 +58,8 @@ Public Class SignInTests
                  Settings().Reload()
                  Assert.Equal(29, Settings()("TrialNumber"))
                  Assert.Equal(Dns.GetHostEntry(Dns.GetHostName()).HostName, Member(chat, "txtTargetIP").Text)
+                 Dim area As Drawing.Rectangle = SystemInformation.WorkingArea
+                 Assert.Equal(New Drawing.Point(area.Right - chat.Width, area.Bottom - chat.Height), chat.Location)
                  Assert.True(Directory.Exists("C:\Temp\Torlavo"))
                  Assert.Contains("Win32_Share.Create: Name=Torlavo Path=C:\Temp\Torlavo Type=0", output.ToString())
                  Dim trayIcon As NotifyIcon = Member(signIn, "NotifyIcon1")
