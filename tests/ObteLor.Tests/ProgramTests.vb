@@ -31,47 +31,42 @@ Public Class ProgramTests
         Xdotool("mousemove --window " & Find(text) & " 5 5 click 1")
     End Sub
 
-    <Fact>
-    Public Sub ExitWithOkEndsTheProgramAfterSignIn()
-        Using program As Process = Start("ObteLor.exe")
+    ' Starts program, does steps with it, and checks that it has ended within ten seconds.
+    Private Shared Sub RunUntilItEnds(ByVal program As String, ByVal steps As Action(Of Process))
+        Using run As Process = Start(program)
             Try
-                Click("Sign In")
-                Find("Send Message")
-                Click("Exit")
-                Click("OK")
-                Assert.True(program.WaitForExit(10000))
+                steps(run)
+                Assert.True(run.WaitForExit(10000))
             Finally
-                If Not program.HasExited Then program.Kill()
+                If Not run.HasExited Then run.Kill()
             End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExitWithOkEndsTheProgramAfterSignIn()
+        RunUntilItEnds("ObteLor.exe", Sub(program)
+                                          Click("Sign In")
+                                          Find("Send Message")
+                                          Click("Exit")
+                                          Click("OK")
+                                      End Sub)
     End Sub
 
     <Fact>
     Public Sub ExitFromTheSignInWindowEndsTheProgram()
-        Using program As Process = Start("ObteLor.exe")
-            Try
-                Click("Exit")
-                Assert.True(program.WaitForExit(10000))
-            Finally
-                If Not program.HasExited Then program.Kill()
-            End Try
-        End Using
+        RunUntilItEnds("ObteLor.exe", Sub(program) Click("Exit"))
     End Sub
 
     <Fact>
     Public Sub StartInstallationRunsSetupFromTheLaunchersFolder()
-        Using launcher As Process = Start("MelviNix.exe")
-            Try
-                Click("Start Installation >>")
-                ' Setup.exe writes to the standard output it shares with the launcher.
-                Dim report As Tasks.Task(Of String) = launcher.StandardOutput.ReadLineAsync()
-                Assert.True(report.Wait(10000))
-                Assert.Equal("Setup.exe started from " & Application.StartupPath & "\Setup.exe", report.Result)
-                Click("Exit")
-                Assert.True(launcher.WaitForExit(10000))
-            Finally
-                If Not launcher.HasExited Then launcher.Kill()
-            End Try
-        End Using
+        RunUntilItEnds("MelviNix.exe", Sub(launcher)
+                                           Click("Start Installation >>")
+                                           ' Setup.exe writes to the standard output it shares with the launcher.
+                                           Dim report As Tasks.Task(Of String) = launcher.StandardOutput.ReadLineAsync()
+                                           Assert.True(report.Wait(10000))
+                                           Assert.Equal("Setup.exe started from " & Application.StartupPath & "\Setup.exe", report.Result)
+                                           Click("Exit")
+                                       End Sub)
     End Sub
 End Class
