@@ -11,4 +11,5 @@ export HOME=$(mktemp -d)
 cd "$HOME"
 # The programs run as their own processes first, while port 8888 is free of the in-process chat.
 mono "$out/xunit.console.exe" "$out/ObteLor.Tests.dll" -noappdomain -class ProgramTests
-mono "$out/xunit.console.exe" "$out/ObteLor.Tests.dll" -noappdomain -noclass ProgramTests
+# The chat's listener, left running, must not hold the run open once the tests end.
+timeout 120 mono "$out/xunit.console.exe" "$out/ObteLor.Tests.dll" -noappdomain -noclass ProgramTests

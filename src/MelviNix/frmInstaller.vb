@@ -23,8 +23,8 @@ Public Class frmInstaller
         '// fill the gradient
         e.Graphics.FillRectangle(_LinearGradientBrush, New Rectangle(1, 0, PanelHead.Width - 1, PanelHead.Height - 1))
 
-        '// finally not forget to dispose the OnPaint eventhandler
-        e.Dispose()
+        '// finally not forget to dispose the gradient brush
+        _LinearGradientBrush.Dispose()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

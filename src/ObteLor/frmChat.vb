@@ -16,7 +16,7 @@ Public Class frmChat
 
     Dim TCPListener As New TcpListener(8888)
     Dim TCPClient As TcpClient
-    Dim ServerThread As New Thread(AddressOf CheckMessages)
+    Dim ServerThread As New Thread(AddressOf CheckMessages) With {.IsBackground = True}
     Dim localIPAddress As IPAddress = Dns.Resolve(Dns.GetHostName()).AddressList(0)
     Dim strFileName As String
     Dim tempTest As String
@@ -26,22 +26,29 @@ Public Class frmChat
             Dim args() As Object
             Dim Bytes As Byte()
             Dim MyStream As NetworkStream
+            TCPListener.Start()
             Do
-                TCPListener.Start()
                 TCPClient = TCPListener.AcceptTcpClient()
-                MyStream = TCPClient.GetStream()
-                ReDim Bytes(TCPClient.ReceiveBufferSize)
-                MyStream.Read(Bytes, 0, TCPClient.ReceiveBufferSize)
-                Dim strMessage As String = System.Text.Encoding.ASCII.GetString(Bytes)
-                args = New Object() {strMessage}
-                Me.Invoke(New MessageDelegate(AddressOf GetMessage), args)
-                Array.Clear(Bytes, 0, TCPClient.ReceiveBufferSize)
+                Try
+                    MyStream = TCPClient.GetStream()
+                    ReDim Bytes(TCPClient.ReceiveBufferSize)
+                    Dim count As Integer = MyStream.Read(Bytes, 0, TCPClient.ReceiveBufferSize)
+                    Dim strMessage As String = System.Text.Encoding.UTF8.GetString(Bytes, 0, count)
+                    args = New Object() {strMessage}
+                    Me.Invoke(New MessageDelegate(AddressOf GetMessage), args)
+                    Array.Clear(Bytes, 0, TCPClient.ReceiveBufferSize)
+                Catch ex As System.IO.IOException
+                    ' A peer that resets its connection loses its message; the listener goes on.
+                    MsgBox(Err.Number & ": " & Err.Description)
+                End Try
                 TCPClient.Close()
-                TCPListener.Stop()
             Loop
 
+        Catch ex As ThreadAbortException
+            ' A background thread, aborted as the program ends: nothing to report.
         Catch ex As System.Exception
             MsgBox(Err.Number & ": " & Err.Description)
+            TCPListener.Stop()
         End Try
     End Sub
 
@@ -106,16 +113,16 @@ Public Class frmChat
     Private Sub btnSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSend.Click
         Me.Cursor = Cursors.WaitCursor
 
+        ' Create new TCPClient with target IP address and port chosen by us(8888)
+        Dim myClient As New TcpClient()
         Try
-            ' Create new TCPClient with target IP address and port chosen by us(8888)
-            Dim myClient As New TcpClient()
             If Not Trim(txtMessage.Text) = Nothing Then
                 myClient.Connect(Me.txtTargetIP.Text, 8888)
                 Dim MyStream As NetworkStream = myClient.GetStream()
                 With MyStream
                     If .CanWrite And .CanRead Then
                         Dim message As String = lblMyHost.Text & " to " & txtTargetIP.Text & " >> " & txtMessage.Text
-                        Dim writeBytes As [Byte]() = System.Text.Encoding.ASCII.GetBytes(message)
+                        Dim writeBytes As [Byte]() = System.Text.Encoding.UTF8.GetBytes(message)
                         .Write(writeBytes, 0, writeBytes.Length)
                         lstChat.Items.Add(message)
                         lstChat.Items(lstChat.Items.Count - 1).ForeColor = Color.WhiteSmoke
@@ -134,6 +141,8 @@ Public Class frmChat
             End If
         Catch Ex As Exception
             MsgBox("TorlavoChat has not been activated on this computer.", MsgBoxStyle.Critical, Nothing)
+        Finally
+            myClient.Close()
         End Try
 
         Me.Cursor = Cursors.Default

@@ -18,7 +18,7 @@ Public Class frmOption
         Try
             Dim regMain As RegistryKey
             regMain = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            regMain.SetValue("ObteLor", "C:\Program Files\Torlavo Radius\ObteLor\ObteLor.exe")
+            regMain.SetValue("ObteLor", Application.ExecutablePath)
             regMain.Close()
 
 

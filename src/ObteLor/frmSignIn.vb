@@ -60,7 +60,7 @@ Public Class frmSignIn
         ' SecondGradientColor.
         Dim linear As New Drawing2D.LinearGradientBrush(r, FirstGradientColor, SecondGradientColor, 1.0F, False)
         e.Graphics.FillRectangle(linear, New Rectangle(1, 0, PanelHead.Width - 1, PanelHead.Height - 1))
-        e.Dispose()
+        linear.Dispose()
 
     End Sub
 
@@ -138,7 +138,7 @@ Public Class frmSignIn
         Dim r As New Rectangle(0, 0, Panel1.Width, Panel1.Height)
         Dim linear As New Drawing2D.LinearGradientBrush(r, FirstGradientColor, SecondGradientColor, 1.0F, False)
         e.Graphics.FillRectangle(linear, New Rectangle(1, 0, Panel1.Width - 1, Panel1.Height - 1))
-        e.Dispose()
+        linear.Dispose()
 
     End Sub
 

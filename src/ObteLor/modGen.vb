@@ -33,8 +33,13 @@ Module modGen
             inPar("MaximumAllowed") = Nothing
             inPar("Description") = Nothing
             Dim outPar As ManagementBaseObject = newShare.InvokeMethod("Create", inPar, Nothing)
+            ' ReturnValue 0 is success and 22 a share of that name already there (an earlier sign-in).
+            If outPar("ReturnValue") <> 0 And outPar("ReturnValue") <> 22 Then
+                MsgBox(outPar("ReturnValue") & ":Share not created")
+            End If
 
         Catch ex As Exception
+            MsgBox(Err.Number & ":" & Err.Description)
         End Try
 
     End Sub

@@ -2,7 +2,8 @@
 ' Mono loads it in place of its own System.Management only at run time (MONO_PATH); the build
 ' references the framework's assembly. It holds only what modGen.ShareFolder calls: a method
 ' invoked on a class, such as Win32_Share's Create, records the share it is given (name, path,
-' type) on standard output and returns ReturnValue 0.
+' type) on standard output and returns ReturnValue 0, or 24 (unknown directory) where the path is
+' no folder.
 Namespace System.Management
     Public Class ManagementScope
     End Class
@@ -46,7 +47,7 @@ Namespace System.Management
         Public Function InvokeMethod(ByVal methodName As String, ByVal inParameters As ManagementBaseObject, ByVal options As InvokeMethodOptions) As ManagementBaseObject
             Console.WriteLine("{0}.{1}: Name={2} Path={3} Type={4}", ClassName, methodName, inParameters("Name"), inParameters("Path"), inParameters("Type"))
             Dim outParameters As New ManagementBaseObject
-            outParameters("ReturnValue") = 0UI
+            outParameters("ReturnValue") = If(IO.Directory.Exists(inParameters("Path")), 0UI, 24UI)
             Return outParameters
         End Function
     End Class

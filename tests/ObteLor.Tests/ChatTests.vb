@@ -20,18 +20,12 @@ Public Class ChatTests
              End Sub)
     End Sub
 
-    ' The listener stops and starts again after each message; what comes in between is lost.
-    Private Shared Sub LetTheListenerRestart()
-        WaitFor(Function() False, 1)
-    End Sub
-
     ' Sends text to target with Send Message; returns the message box it brought, if any.
     Private Shared Function Send(ByVal chat As Form, ByVal target As String, ByVal text As String, ByVal shown As Integer) As String
         Dim messages As ListView = Member(chat, "lstChat")
         Dim before As Integer = messages.Items.Count
         Member(chat, "txtTargetIP").Text = target
         Member(chat, "txtMessage").Text = text
-        LetTheListenerRestart()
         Return Answering(Sub()
                              Member(chat, "btnSend").PerformClick()
                              WaitFor(Function() messages.Items.Count >= before + shown)
@@ -50,8 +44,11 @@ Public Class ChatTests
                  Assert.Null(Send(chat, host, "hello", 2))
                  Dim line As String = host & " to " & host & " >> hello"
                  Assert.Equal(line, messages.Items(before).Text)
-                 Assert.Equal(line, messages.Items(before + 1).Text.TrimEnd(ChrW(0)))
+                 Assert.Equal(line, messages.Items(before + 1).Text)
                  Assert.Equal("", Member(chat, "txtMessage").Text)
+
+                 Assert.Null(Send(chat, host, "héllo café", 2))
+                 Assert.Equal(host & " to " & host & " >> héllo café", messages.Items(before + 3).Text)
              End Sub)
     End Sub
 
@@ -72,7 +69,6 @@ Public Class ChatTests
                  Dim messages As ListView = Member(chat, "lstChat")
                  Dim before As Integer = messages.Items.Count
                  Member(chat, "chkSilent").Checked = True
-                 LetTheListenerRestart()
                  Dim shown As String = Answering(Sub()
                                                      Using peer As New TcpClient(Dns.GetHostName(), 8888)
                                                          Dim bytes As Byte() = System.Text.Encoding.ASCII.GetBytes("peer to me >> hi")
@@ -81,8 +77,20 @@ Public Class ChatTests
                                                      WaitFor(Function() messages.Items.Count > before)
                                                  End Sub, Press("OK"))
                  Assert.Null(shown)
-                 Assert.Equal("peer to me >> hi", messages.Items(before).Text.TrimEnd(ChrW(0)))
+                 Assert.Equal("peer to me >> hi", messages.Items(before).Text)
                  Assert.Equal(Drawing.Color.Yellow, messages.Items(before).ForeColor)
+
+                 ' A peer that resets its connection brings an error; the listener goes on.
+                 Dim reset As String = Answering(Sub()
+                                                     Dim resetting As New TcpClient(Dns.GetHostName(), 8888) With {.LingerState = New LingerOption(True, 0)}
+                                                     resetting.Client.Close()
+                                                     Using peer As New TcpClient(Dns.GetHostName(), 8888)
+                                                         peer.GetStream().Write({65}, 0, 1)
+                                                     End Using
+                                                     WaitFor(Function() messages.Items.Count > before + 1)
+                                                 End Sub, Press("OK"))
+                 Assert.Contains("reset", reset)
+                 Assert.Equal("A", messages.Items(before + 1).Text)
              End Sub)
     End Sub
 
@@ -104,7 +112,7 @@ Public Class ChatTests
                  Dim run As Func(Of Object) = Function() Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue("ObteLor")
 
                  Assert.Null(Options(chat, True, "btnOK"))
-                 Assert.Equal("C:\Program Files\Torlavo Radius\ObteLor\ObteLor.exe", run())
+                 Assert.Equal(Application.ExecutablePath, run())
                  Assert.Null(Options(chat, False, "btnCancel"))
                  Assert.NotNull(run())
                  Assert.Null(Options(chat, False, "btnOK"))

@@ -72,6 +72,21 @@ Public Class SignInTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ShareThatCannotBeCreatedIsReported()
+        Dim shareFolder As Reflection.MethodInfo = GetType(ObteLor.frmSignIn).Assembly.GetType("ObteLor.modGen").GetMethod("ShareFolder")
+        Dim shown As String = Nothing
+        Dim current As String = Environment.CurrentDirectory
+        ' A new current folder, which holds no C:\Temp\Torlavo to share.
+        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Try
+            OnUI(Sub() shown = Answering(Sub() shareFolder.Invoke(Nothing, Nothing), Press("OK")))
+        Finally
+            Environment.CurrentDirectory = current
+        End Try
+        Assert.Equal("24:Share not created", shown)
+    End Sub
+
     ' Types code into the activation dialog that the sign-in window opens; returns what it answers.
     Private Shared Function EnterCode(ByVal signIn As Form, ByVal code As String, ByRef fieldAfter As String) As String
         Dim answer As String = Nothing

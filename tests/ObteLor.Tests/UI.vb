@@ -24,6 +24,9 @@ Friend Module UI
             thread.SetApartmentState(ApartmentState.STA)
             thread.Start()
             ready.WaitOne()
+            ' Mono's finalizers of the forms left open can fail as the run ends: it ends at its exit
+            ' instead, with the runner's exit code.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() ExitNow(Environment.ExitCode)
         End If
         Dim failure As Exception = Nothing
         host.Invoke(Sub()
@@ -50,17 +53,10 @@ Friend Module UI
         Return ObteLorAssembly.GetType("My.MyProject").GetProperty("Forms", Members).GetValue(Nothing)
     End Function
 
-    ' The chat window, shown. Its listener thread ends only with the program's process (Exit kills
-    ' it), and shows a message box for whatever stops it, so it would hold the test run open: the run
-    ' ends at its exit instead, with the runner's exit code.
+    ' The chat window, shown. Its listener is a background thread: the test run ends with it running.
     Friend Function ChatWindow() As Form
         Dim chat As Form = DefaultForm("frmChat")
         chat.Show()
-        Dim listener As Thread = chat.GetType().GetField("ServerThread", Members).GetValue(chat)
-        If Not listener.IsBackground Then
-            listener.IsBackground = True
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() ExitNow(Environment.ExitCode)
-        End If
         Return chat
     End Function
 
