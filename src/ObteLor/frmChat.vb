@@ -70,7 +70,7 @@ Public Class frmChat
         End Try
     End Sub
 
-    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmChat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim area As Rectangle = SystemInformation.WorkingArea
         Dim x As Integer = area.Left + area.Width - Me.Width
@@ -93,7 +93,7 @@ Public Class frmChat
         lblMyHost.Text = IpEntry.HostName
     End Sub
 
-    Private Sub btnExit_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim iReply As Integer
         iReply = MsgBox("Sure to exit?", MsgBoxStyle.OkCancel)
         If iReply = MsgBoxResult.Ok Then
@@ -148,7 +148,7 @@ Public Class frmChat
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionOption.Click
+    Private Sub OptionOption_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionOption.Click
         frmOption.ShowDialog()
     End Sub
 
@@ -249,7 +249,7 @@ Public Class frmChat
         txtTargetIP.Text = LBox.SelectedItem
     End Sub
 
-    Private Sub btnShareFile_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnShareFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenDialogue()
     End Sub
 

@@ -23,7 +23,7 @@ Public Class frmSignIn
     ''' Registered copies exit early; height 307 cuts off btnCode, which sits at the bottom of the
     ''' form.
     ''' </summary>
-    Private Sub frmNick_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSignIn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If SL.isRegistered Then
             lblTrial.Visible = False
@@ -53,7 +53,7 @@ Public Class frmSignIn
 
     End Sub
 
-    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelHead.Paint
+    Private Sub PanelHead_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelHead.Paint
 
         Dim r As New Rectangle(0, 0, PanelHead.Width, PanelHead.Height)
         ' An angle of 1 degree gives a near-horizontal fade from FirstGradientColor to
@@ -133,7 +133,7 @@ Public Class frmSignIn
 
     End Sub
 
-    Private Sub Panel1_Paint_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
 
         Dim r As New Rectangle(0, 0, Panel1.Width, Panel1.Height)
         Dim linear As New Drawing2D.LinearGradientBrush(r, FirstGradientColor, SecondGradientColor, 1.0F, False)
