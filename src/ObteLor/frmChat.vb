@@ -189,8 +189,7 @@ Public Class frmChat
     Private Sub ShowHelp()
         Dim strApPath As String = Application.StartupPath
         Dim strFile As String = strApPath & "\ObteLor.chm"
-        Dim proc As Process
-        proc = Process.Start(strFile)
+        Process.Start(strFile)
     End Sub
     Private Sub ToolExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolExit.Click
 
@@ -266,13 +265,10 @@ Public Class frmChat
         strFileName = ofd.FileName()
         Search = strFileName
 
-        Dim TempStr As String
         Dim Test() As Char = {Chr(92)}
         strSplit = Search.Split(Test)
-        TempStr = ""
-        TempStr = (strSplit(strSplit.Length - 1))
 
-        lblFileName.Text = TempStr
+        lblFileName.Text = strSplit(strSplit.Length - 1)
         txtMessage.Text = strFileName
     End Sub
 
